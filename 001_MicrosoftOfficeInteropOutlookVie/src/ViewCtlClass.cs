@@ -648,5 +648,16 @@ namespace Microsoft.Office.Interop.OutlookViewCtl {
         public virtual extern void ExplorerBeforeViewSwitch(
                     [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string bStrNewView, 
                     ref bool pVarCancel);
+        
+        /// <summary>
+        ///The control's events, reached through ViewCtlEvents_EventProvider
+        ///</summary>
+        public virtual extern event ViewCtlEvents_BeforeViewSwitchEventHandler BeforeViewSwitch;
+        
+        public virtual extern event ViewCtlEvents_ViewSwitchEventHandler ViewSwitch;
+        
+        public virtual extern event ViewCtlEvents_ActivateEventHandler Activate;
+        
+        public virtual extern event ViewCtlEvents_SelectionChangeEventHandler SelectionChange;
     }
 }

@@ -45,27 +45,23 @@ namespace Microsoft.Office.Interop.OutlookViewCtl {
     ///ViewCtlEvents_BeforeViewSwitchEventHandler Delegate
     ///</summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void ViewCtlEvents_BeforeViewSwitchEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string newView, [System.Runtime.InteropServices.InAttribute()] ref bool Cancel);
     
     /// <summary>
     ///ViewCtlEvents_ViewSwitchEventHandler Delegate
     ///</summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void ViewCtlEvents_ViewSwitchEventHandler();
     
     /// <summary>
     ///ViewCtlEvents_ActivateEventHandler Delegate
     ///</summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void ViewCtlEvents_ActivateEventHandler();
     
     /// <summary>
     ///ViewCtlEvents_SelectionChangeEventHandler Delegate
     ///</summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void ViewCtlEvents_SelectionChangeEventHandler();
 }

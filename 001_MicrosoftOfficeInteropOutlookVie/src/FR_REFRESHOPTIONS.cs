@@ -1,0 +1,9 @@
+namespace Microsoft.Office.Interop.OutlookViewCtl {
+    
+    
+    /// <summary>
+    ///The options of RefreshFieldRegistry
+    ///</summary>
+    public enum FR_REFRESHOPTIONS {
+    }
+}

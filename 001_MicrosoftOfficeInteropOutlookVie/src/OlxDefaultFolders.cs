@@ -1,0 +1,11 @@
+namespace Microsoft.Office.Interop.OutlookViewCtl {
+    
+    
+    /// <summary>
+    ///The folder type that OpenSharedDefaultFolder opens
+    ///</summary>
+    public enum OlxDefaultFolders {
+        
+        olFolderInbox = 6,
+    }
+}
