@@ -1,7 +1,8 @@
 // Stand-in for the view control's COM server inside the mail client, which is not on this
 // machine. It keeps what it is set to, holds the items of the folders it is given, records the
 // commands it is asked to run, and raises ViewCtlEvents to the sinks advised on its connection
-// point. A ViewCtlClass is bound to it the way COM activation would (see the README).
+// point (ConnectionPointContainer.cs). A ViewCtlClass is bound to it the way COM activation
+// would (see the README).
 namespace ViewCtlHost {
     using System;
     using System.Collections;
@@ -10,24 +11,23 @@ namespace ViewCtlHost {
     using Microsoft.Office.Interop.OutlookViewCtl;
 
     [ComVisible(true), ClassInterface(ClassInterfaceType.None)]
-    public class ViewControl : IViewCtl, UCOMIConnectionPointContainer, UCOMIConnectionPoint {
+    public class ViewControl : Stubs.ConnectionPointContainer, IViewCtl {
         public readonly Dictionary<string, string[]> Folders = new Dictionary<string, string[]>();
         public readonly List<string> Commands = new List<string>();
-        public readonly Dictionary<int, ViewCtlEvents> Sinks = new Dictionary<int, ViewCtlEvents>();
-        public int FindConnectionPointCalls;
-        private int nextCookie;
         private string view;
+
+        public ViewControl() : base(typeof(ViewCtlEvents).GUID) { }
 
         public string View {
             get { return view; }
             set {
                 bool cancel = false;
-                foreach (ViewCtlEvents sink in new List<ViewCtlEvents>(Sinks.Values))
+                foreach (ViewCtlEvents sink in SinksOf<ViewCtlEvents>())
                     sink.BeforeViewSwitch(value, ref cancel);
                 if (cancel)
                     return;
                 view = value;
-                foreach (ViewCtlEvents sink in new List<ViewCtlEvents>(Sinks.Values))
+                foreach (ViewCtlEvents sink in SinksOf<ViewCtlEvents>())
                     sink.ViewSwitch();
             }
         }
@@ -103,23 +103,5 @@ namespace ViewCtlHost {
         public void GoToDate(string newDate) { Commands.Add("GoToDate " + newDate); }
         public void RefreshFieldRegistry(FR_REFRESHOPTIONS fro) { Commands.Add("RefreshFieldRegistry " + fro); }
         public void ExplorerBeforeViewSwitch(string bStrNewView, ref bool pVarCancel) { Commands.Add("ExplorerBeforeViewSwitch " + bStrNewView); }
-
-        // The connection point is handed out as a real COM wrapper, as COM would, so that the
-        // provider can release it.
-        public void FindConnectionPoint(ref Guid riid, out UCOMIConnectionPoint ppCP) {
-            if (riid != typeof(ViewCtlEvents).GUID)
-                throw new COMException("No such connection point", unchecked((int)0x80040200));
-            FindConnectionPointCalls++;
-            ppCP = (UCOMIConnectionPoint)Marshal.GetTypedObjectForIUnknown(Marshal.GetIUnknownForObject(this), Type.GetType("System.__ComObject"));
-        }
-        public void EnumConnectionPoints(out UCOMIEnumConnectionPoints ppEnum) { throw new NotImplementedException(); }
-        public void GetConnectionInterface(out Guid pIID) { pIID = typeof(ViewCtlEvents).GUID; }
-        public void GetConnectionPointContainer(out UCOMIConnectionPointContainer ppCPC) { ppCPC = this; }
-        public void Advise(object pUnkSink, out int pdwCookie) {
-            pdwCookie = ++nextCookie;
-            Sinks.Add(pdwCookie, (ViewCtlEvents)pUnkSink);
-        }
-        public void Unadvise(int dwCookie) { Sinks.Remove(dwCookie); }
-        public void EnumConnections(out UCOMIEnumConnections ppEnum) { throw new NotImplementedException(); }
     }
 }
