@@ -81,6 +81,7 @@ Public Class frmBCMHelp
         If PrevInstance() = FirstInstance Then
             End
         End If
+        CurrentColorScheme = "Blue"
         BuildTOC()
         DisplayHelp()
 
@@ -91,11 +92,10 @@ Public Class frmBCMHelp
         Me.Top = Screen.PrimaryScreen.Bounds.Top + AppHt
         Me.Height = Screen.PrimaryScreen.Bounds.Height - (AppHt * 2)
 
-        CurrentColorScheme = "Blue"
         ' Setting this here lets F1 help open the compiled help file beside the executable.
         Me.HelpProvider.HelpNamespace = Application.StartupPath & "\BCMHelp.chm"
 
-        FileSystemWatcher.Path = Environment.GetEnvironmentVariables("TEMP")
+        FileSystemWatcher.Path = Environment.GetEnvironmentVariable("TEMP")
         ' Only a file named exactly bcmtopic in the temp folder matches. A rename or write to it
         ' re-runs DisplayHelp.
         FileSystemWatcher.Filter = "bcmtopic"
@@ -261,46 +261,61 @@ Public Class frmBCMHelp
         Select Case CurrentColorScheme
             Case "Blue"
                 Dim imgleftoff As Image
-                imgleftoff = Image.FromFile(Application.StartupPath & "\leftoffsmallblue.bmp")
+                imgleftoff = Image.FromFile(Path.Combine(Application.StartupPath, "leftoffsmallblue.bmp"))
                 Dim imgleft As Image
-                imgleft = Image.FromFile(Application.StartupPath & "\leftsmallblue.bmp")
+                imgleft = Image.FromFile(Path.Combine(Application.StartupPath, "leftsmallblue.bmp"))
 
                 Dim imgrightoff As Image
-                imgrightoff = Image.FromFile(Application.StartupPath & "\rightoffsmallblue.bmp")
+                imgrightoff = Image.FromFile(Path.Combine(Application.StartupPath, "rightoffsmallblue.bmp"))
                 Dim imgright As Image
-                imgright = Image.FromFile(Application.StartupPath & "\rightsmallblue.bmp")
+                imgright = Image.FromFile(Path.Combine(Application.StartupPath, "rightsmallblue.bmp"))
 
                 Dim imghelpbook As Image
-                imghelpbook = Image.FromFile(Application.StartupPath & "\bookblue.bmp")
+                imghelpbook = Image.FromFile(Path.Combine(Application.StartupPath, "bookblue.bmp"))
+                pbOffLeft.Image = imgleftoff
+                pbLeft.Image = imgleft
+                pbOffRight.Image = imgrightoff
+                pbRight.Image = imgright
+                pbHelpBook.Image = imghelpbook
 
             Case "Olive"
                 Dim imgleftoff As Image
-                imgleftoff = Image.FromFile(Application.StartupPath & "\leftoffsmallolive.bmp")
+                imgleftoff = Image.FromFile(Path.Combine(Application.StartupPath, "leftoffsmallolive.bmp"))
                 Dim imgleft As Image
-                imgleft = Image.FromFile(Application.StartupPath & "\leftsmallolive.bmp")
+                imgleft = Image.FromFile(Path.Combine(Application.StartupPath, "leftsmallolive.bmp"))
 
                 Dim imgrightoff As Image
-                imgrightoff = Image.FromFile(Application.StartupPath & "\rightoffsmallolive.bmp")
+                imgrightoff = Image.FromFile(Path.Combine(Application.StartupPath, "rightoffsmallolive.bmp"))
                 Dim imgright As Image
-                imgright = Image.FromFile(Application.StartupPath & "\rightsmallolive.bmp")
+                imgright = Image.FromFile(Path.Combine(Application.StartupPath, "rightsmallolive.bmp"))
 
                 Dim imghelpbook As Image
-                imghelpbook = Image.FromFile(Application.StartupPath & "\bookolive.bmp")
+                imghelpbook = Image.FromFile(Path.Combine(Application.StartupPath, "bookolive.bmp"))
+                pbOffLeft.Image = imgleftoff
+                pbLeft.Image = imgleft
+                pbOffRight.Image = imgrightoff
+                pbRight.Image = imgright
+                pbHelpBook.Image = imghelpbook
 
 
             Case "Silver"
                 Dim imgleftoff As Image
-                imgleftoff = Image.FromFile(Application.StartupPath & "\leftoffsmallsilver.bmp")
+                imgleftoff = Image.FromFile(Path.Combine(Application.StartupPath, "leftoffsmallsilver.bmp"))
                 Dim imgleft As Image
-                imgleft = Image.FromFile(Application.StartupPath & "\leftsmallsilver.bmp")
+                imgleft = Image.FromFile(Path.Combine(Application.StartupPath, "leftsmallsilver.bmp"))
 
                 Dim imgrightoff As Image
-                imgrightoff = Image.FromFile(Application.StartupPath & "\rightoffsmallsilver.bmp")
+                imgrightoff = Image.FromFile(Path.Combine(Application.StartupPath, "rightoffsmallsilver.bmp"))
                 Dim imgright As Image
-                imgright = Image.FromFile(Application.StartupPath & "\rightsmallsilver.bmp")
+                imgright = Image.FromFile(Path.Combine(Application.StartupPath, "rightsmallsilver.bmp"))
 
                 Dim imghelpbook As Image
-                imghelpbook = Image.FromFile(Application.StartupPath & "\booksilver.bmp")
+                imghelpbook = Image.FromFile(Path.Combine(Application.StartupPath, "booksilver.bmp"))
+                pbOffLeft.Image = imgleftoff
+                pbLeft.Image = imgleft
+                pbOffRight.Image = imgrightoff
+                pbRight.Image = imgright
+                pbHelpBook.Image = imghelpbook
 
         End Select
 
@@ -375,6 +390,48 @@ Public Class frmBCMHelp
     ''--------------right click------------------------
     Private Sub pbRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbRight.Click
         WideForm()
+    End Sub
+
+    ''--------------DisplayHelp------------------------
+    ' Shows the topic that %TEMP%\bcmtopic asks for: a title of the contents, optionally followed
+    ' by a tab and a colour scheme (Blue, Olive or Silver). With no request the panel stands narrow.
+    Private Sub DisplayHelp()
+        Dim Request As String
+
+        If Not File.Exists(Environment.GetEnvironmentVariable("TEMP") & "\bcmtopic") Then
+            NarrowForm()
+            Exit Sub
+        End If
+        Request = File.ReadAllText(Environment.GetEnvironmentVariable("TEMP") & "\bcmtopic").TrimEnd(ControlChars.Cr, ControlChars.Lf)
+        TabPos = InStr(Request, vbTab)
+        If TabPos = 0 Then TabPos = Len(Request) + 1
+        If Array.IndexOf(TOCText, Mid(Request, 1, TabPos - 1)) < 0 Then Exit Sub
+
+        CurrentTopic = Mid(Request, 1, TabPos - 1)
+        If TabPos < Len(Request) Then CurrentColorScheme = Mid(Request, TabPos + 1)
+        WideForm()
+        For Each TopNode As TreeNode In tvwTOC.Nodes
+            If TopNode.Text = CurrentTopic Then tvwTOC.SelectedNode = TopNode
+            For Each SubNode As TreeNode In TopNode.Nodes
+                If SubNode.Text = CurrentTopic Then tvwTOC.SelectedNode = SubNode
+            Next
+        Next
+        ShowTopic(CurrentTopic)
+        Me.Invalidate()
+    End Sub
+
+    ''--------------ShowTopic------------------------
+    ' The page of a title of the contents is at the next index of TOCFile (see BuildTOC). It is kept
+    ' in CurrentFile and shown from the compiled help file beside the executable.
+    Private Sub ShowTopic(ByVal Topic As String)
+        Dim Index As Integer = Array.IndexOf(TOCText, Topic)
+        If Index < 0 Then Exit Sub
+        CurrentFile = TOCFile(Index + 1)
+        AxWebBrowser.Navigate("mk:@MSITStore:" & Application.StartupPath & "\BCMHelp.chm::/" & CurrentFile)
+    End Sub
+
+    Private Sub tvwTOC_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwTOC.AfterSelect
+        ShowTopic(e.Node.Text)
     End Sub
 
     ''--------------Function BuildTOC------------------------
