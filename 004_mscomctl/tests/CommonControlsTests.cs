@@ -123,8 +123,15 @@ public class CommonControlsTests
     }
 
     [Fact]
-    public void SliderProgressBarStatusBarTabStripAndTabCallsReachTheirControl()
+    public void ItemSliderProgressBarStatusBarTabStripAndTabCallsReachTheirControl()
     {
+        var item = new Host.ListItem();
+        var subItem = new Host.ListSubItem();
+        Assert.True(Bind<ListItemClass>(item).EnsureVisible());
+        Bind<ListItemClass>(item).let_Tag(1);
+        Bind<ListSubItemClass>(subItem).let_Tag(2);
+        Assert.Equal(new object[] { 1, 2 }, new[] { item.Tag, subItem.Tag });
+
         var slider = new Host.Slider { SelStart = 2, SelLength = 5 };
         var progressBar = new Host.ProgressBar();
         var statusBar = new Host.StatusBar();
