@@ -49,7 +49,8 @@ namespace Microsoft.Office.Interop.OutlookViewCtl {
                 int count = m_aEventSinkHelpers.Count;
                 for (int index1 = 0; index1 < count; ++index1) {
                     ViewCtlEvents_SinkHelper sinkhelper = (ViewCtlEvents_SinkHelper)m_aEventSinkHelpers[index1];
-                    if (handlerOf(sinkhelper) == null || !handlerOf(sinkhelper).Equals(value))
+                    Delegate handler = handlerOf(sinkhelper);
+                    if (handler == null || !handler.Equals(value))
                         continue;
                     m_aEventSinkHelpers.RemoveAt(index1);
                     m_ConnectionPoint.Unadvise(sinkhelper.m_dwCookie);

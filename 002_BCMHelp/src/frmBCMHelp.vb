@@ -396,18 +396,20 @@ Public Class frmBCMHelp
     ' Shows the topic that %TEMP%\bcmtopic asks for: a title of the contents, optionally followed
     ' by a tab and a colour scheme (Blue, Olive or Silver). With no request the panel stands narrow.
     Private Sub DisplayHelp()
-        Dim Request As String
+        Dim RequestFile As String = Environment.GetEnvironmentVariable("TEMP") & "\bcmtopic"
+        Dim Request, Topic As String
 
-        If Not File.Exists(Environment.GetEnvironmentVariable("TEMP") & "\bcmtopic") Then
+        If Not File.Exists(RequestFile) Then
             NarrowForm()
             Exit Sub
         End If
-        Request = File.ReadAllText(Environment.GetEnvironmentVariable("TEMP") & "\bcmtopic").TrimEnd(ControlChars.Cr, ControlChars.Lf)
+        Request = File.ReadAllText(RequestFile).TrimEnd(ControlChars.Cr, ControlChars.Lf)
         TabPos = InStr(Request, vbTab)
         If TabPos = 0 Then TabPos = Len(Request) + 1
-        If Array.IndexOf(TOCText, Mid(Request, 1, TabPos - 1)) < 0 Then Exit Sub
+        Topic = Mid(Request, 1, TabPos - 1)
+        If Array.IndexOf(TOCText, Topic) < 0 Then Exit Sub
 
-        CurrentTopic = Mid(Request, 1, TabPos - 1)
+        CurrentTopic = Topic
         If TabPos < Len(Request) Then CurrentColorScheme = Mid(Request, TabPos + 1)
         WideForm()
         For Each TopNode As TreeNode In tvwTOC.Nodes

@@ -5,6 +5,7 @@
 namespace CommonControlsHost {
     using System;
     using System.Collections.Generic;
+    using System.Linq;
     using System.Runtime.InteropServices;
 
     [ComVisible(true), ClassInterface(ClassInterfaceType.None)]
@@ -42,7 +43,7 @@ namespace CommonControlsHost {
         public void let_ColumnHeaderIcons(object ppImageList) { ColumnHeaderIcons = ppImageList; }
         public void let_Picture(stdole.IPictureDisp ppPictureDisp) { Picture = ppPictureDisp; }
 
-        private List<ListItem> Rows { get { return new List<object>(ListItems.Entries.ToArray()).ConvertAll(entry => (ListItem)entry); } }
+        private List<ListItem> Rows { get { return ListItems.Entries.Cast<ListItem>().ToList(); } }
 
         // Looks for the text from the item at Index (the first by default), whole or, with
         // fPartial 1 (lvwPartial), at its start, as the control does, ignoring case.
