@@ -590,7 +590,7 @@ Public Class frmBCMHelp
         End If
     End Function
 
-    Public Sub FileSystemWatcher_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher.Changed
+    Public Sub FileSystemWatcher_Changed(ByVal sender As Object, ByVal e As System.IO.FileSystemEventArgs) Handles FileSystemWatcher.Changed, FileSystemWatcher.Renamed
         DisplayHelp()
 
     End Sub

@@ -40,6 +40,13 @@ Public Class frmBCMHelpTests
         Return "mk:@MSITStore:" & Application.StartupPath & "\BCMHelp.chm::/" & Page
     End Function
 
+    Private Sub WaitForPage(ByVal Page As String)
+        Dim Waited As Stopwatch = Stopwatch.StartNew()
+        Do While Panel.AxWebBrowser.LocationURL <> PageUrl(Page) And Waited.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+        Loop
+    End Sub
+
     ' The colour that Paint gives the tab under the header in the panel's scheme.
     Private Function TabColor() As Integer
         Using Picture As New Bitmap(Panel.Width, Panel.Height)
@@ -82,12 +89,21 @@ Public Class frmBCMHelpTests
     Public Sub WritingTheRequestWhileThePanelRunsShowsTheNewTopic()
         Start()
         Request("Third")
-        Dim Waited As Stopwatch = Stopwatch.StartNew()
-        Do While Panel.AxWebBrowser.LocationURL <> PageUrl("third.htm") And Waited.ElapsedMilliseconds < 10000
-            Application.DoEvents()
-        Loop
+        WaitForPage("third.htm")
         Assert.Equal(PageUrl("third.htm"), Panel.AxWebBrowser.LocationURL)
         Assert.True(Panel.tvwTOC.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ARequestMovedOntoTheRequestFileWhileThePanelRunsShowsItsTopic()
+        Request("First")
+        Start()
+        ' Replace renames the file onto the request file; Mono's Move links and unlinks instead.
+        File.WriteAllText(Path.Combine(Folder, "staging"), "Second")
+        File.Replace(Path.Combine(Folder, "staging"), Path.Combine(Folder, "bcmtopic"), Nothing)
+        WaitForPage("second.htm")
+        Assert.Equal(PageUrl("second.htm"), Panel.AxWebBrowser.LocationURL)
+        Assert.Equal("Second", Panel.tvwTOC.SelectedNode.Text)
     End Sub
 
     <Fact>
