@@ -46,6 +46,9 @@ namespace Microsoft.Office.Interop.OutlookViewCtl {
         private void Remove(Delegate value, Func<ViewCtlEvents_SinkHelper, Delegate> handlerOf) {
             System.Threading.Monitor.Enter(this);
             try {
+                // No list before the first add or after the last removal: nothing is advised.
+                if (m_aEventSinkHelpers == null)
+                    return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int index1 = 0; index1 < count; ++index1) {
                     ViewCtlEvents_SinkHelper sinkhelper = (ViewCtlEvents_SinkHelper)m_aEventSinkHelpers[index1];

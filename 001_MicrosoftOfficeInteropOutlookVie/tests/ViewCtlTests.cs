@@ -55,6 +55,7 @@ public class ViewCtlTests
         events.ViewSwitch -= first;
         ctl.View = "Calendar";
         events.ViewSwitch -= second;
+        events.ViewSwitch -= second;
         ctl.View = "Cards";
         Assert.Equal(new[] { "first Messages", "second Messages", "second Calendar" }, got);
         Assert.Empty(host.Sinks);

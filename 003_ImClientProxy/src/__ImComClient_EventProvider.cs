@@ -51,6 +51,9 @@ namespace ImClientProxy
             System.Threading.Monitor.Enter(this);
             try
             {
+                // No list before the first add or after the last removal: nothing is advised.
+                if (m_aEventSinkHelpers == null)
+                    return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int index1 = 0; index1 < count; ++index1)
                 {
@@ -104,6 +107,8 @@ namespace ImClientProxy
             System.Threading.Monitor.Enter(this);
             try
             {
+                if (m_aEventSinkHelpers == null)
+                    return;
                 int count = m_aEventSinkHelpers.Count;
                 for (int index1 = 0; index1 < count; ++index1)
                 {

@@ -64,6 +64,17 @@ public class EventProviderTests
     }
 
     [Fact]
+    public void RemovingAHandlerWithNoneAddedOrAfterTheLastWasRemovedDoesNothing()
+    {
+        provider.remove_DocumentErrorEvent(documentError);
+        provider.add_StatisticsEvent(statistics);
+        provider.remove_StatisticsEvent(statistics);
+        provider.remove_StatisticsEvent(statistics);
+        RaiseBoth();
+        Assert.Empty(got);
+    }
+
+    [Fact]
     public void DisposeUnadvisesEverySink()
     {
         provider.add_DocumentErrorEvent(documentError);
