@@ -463,10 +463,12 @@ Public Class frmBCMHelp
         '-- line into a string array, and
         '-- counting number of lines
         '---------------------------------
-        FileOpen(1, Environment.CurrentDirectory & "\BCMHelp.hhc", OpenMode.Input)
+        ' The file beside the program is read whatever folder it was started in. Each line is read
+        ' whole, so a title may hold commas, and without the white space at either end.
+        FileOpen(1, Application.StartupPath & "\BCMHelp.hhc", OpenMode.Input)
         Do Until EOF(1)
             ReDim Preserve FileLine(I)
-            Input(1, FileLine(I))
+            FileLine(I) = LineInput(1).Trim()
             I = I + 1
         Loop
         FileClose(1)

@@ -5,8 +5,8 @@ Imports System.Windows.Forms
 Imports BCMHelp
 Imports Xunit
 
-' Each test starts the panel as the program does, from a folder that holds its contents file and
-' with TEMP pointing there, so that the request file is written beside it.
+' Each test starts the panel as the program does, with its contents file beside the program, from
+' another folder, and with TEMP pointing there, so that the request file is written in that folder.
 Public Class frmBCMHelpTests
     Implements IDisposable
 
@@ -15,9 +15,9 @@ Public Class frmBCMHelpTests
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
-        File.WriteAllLines(Path.Combine(Folder, "BCMHelp.hhc"), Split(
+        File.WriteAllLines(Path.Combine(Application.StartupPath, "BCMHelp.hhc"), Split(
             "<HTML>|<BODY>|<UL>|" & Entry("First", "first.htm") & "<UL>|" & Entry("Second", "second.htm") &
-            "<UL>|" & Entry("Deep", "deep.htm") & "</UL>|</UL>|" & Entry("Third", "third.htm") & "</UL>|</BODY>|</HTML>", "|"))
+            "<UL>|" & Entry("Deep", "deep.htm") & "</UL>|</UL>|" & Entry("Third, Last", "third.htm") & "</UL>|</BODY>|</HTML>", "|"))
         Environment.CurrentDirectory = Folder
         Environment.SetEnvironmentVariable("TEMP", Folder)
     End Sub
@@ -67,7 +67,7 @@ Public Class frmBCMHelpTests
     <Fact>
     Public Sub TheStartBuildsTheTreeFromLevelsOneAndTwoAndStandsNarrowWithoutARequest()
         Start()
-        Assert.Equal({"First", "Third"}, Panel.tvwTOC.Nodes.Cast(Of TreeNode).Select(Function(Node) Node.Text))
+        Assert.Equal({"First", "Third, Last"}, Panel.tvwTOC.Nodes.Cast(Of TreeNode).Select(Function(Node) Node.Text))
         Assert.Equal("Second", Panel.tvwTOC.Nodes(0).Nodes.Cast(Of TreeNode).Single().Text)
         Assert.Empty(Panel.tvwTOC.Nodes(0).Nodes(0).Nodes)
         Assert.Equal(200, Panel.Width)
@@ -88,7 +88,7 @@ Public Class frmBCMHelpTests
     <Fact>
     Public Sub WritingTheRequestWhileThePanelRunsShowsTheNewTopic()
         Start()
-        Request("Third")
+        Request("Third, Last")
         WaitForPage("third.htm")
         Assert.Equal(PageUrl("third.htm"), Panel.AxWebBrowser.LocationURL)
         Assert.True(Panel.tvwTOC.Visible)
