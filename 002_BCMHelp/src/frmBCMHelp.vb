@@ -258,6 +258,8 @@ Public Class frmBCMHelp
         e.Graphics.FillEllipse(pinkbrush, BulletEllipse2)
 
         '- set images
+        ' The images shown until now are let go once the scheme's images have replaced them.
+        Dim OldImages() As Image = {pbOffLeft.Image, pbLeft.Image, pbOffRight.Image, pbRight.Image, pbHelpBook.Image}
         Select Case CurrentColorScheme
             Case "Blue"
                 Dim imgleftoff As Image
@@ -318,6 +320,16 @@ Public Class frmBCMHelp
                 pbHelpBook.Image = imghelpbook
 
         End Select
+        If pbLeft.Image IsNot OldImages(1) Then
+            For Each OldImage As Image In OldImages
+                If OldImage IsNot Nothing Then OldImage.Dispose()
+            Next
+        End If
+
+        ' The brushes, pens and fonts made for this paint are let go once it is done.
+        For Each PaintTool As IDisposable In New IDisposable() {br, brgold, brolive, brsilver, penhead1, br_blue, br_olive, br_silver, br_darkblue, br_darkolive, br_darksilver, brblue_outline, brolive_outline, brsilver_outline, br_white, br_black, br_dkblue, br_background, ty, tytl}
+            PaintTool.Dispose()
+        Next
 
     End Sub
 

@@ -107,6 +107,15 @@ Public Class frmBCMHelpTests
     End Sub
 
     <Fact>
+    Public Sub ARepaintLetsGoOfTheImagesThatItReplaces()
+        Start()
+        Dim Shown As Image = Panel.pbLeft.Image
+        Panel.Refresh()
+        Assert.NotSame(Shown, Panel.pbLeft.Image)
+        Assert.Throws(Of ArgumentException)(Function() Shown.Width)
+    End Sub
+
+    <Fact>
     Public Sub SelectingANodeShowsItsPage()
         Request("First")
         Start()
