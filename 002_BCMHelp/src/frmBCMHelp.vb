@@ -341,13 +341,13 @@ Public Class frmBCMHelp
     End Sub
 
     Private Sub lblBCMTours_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblBCMTours.LinkClicked
-        ' Two parent steps from the system directory reach the drive root. The page path is not
-        ' quoted, so it stays one argument only while the startup path has no spaces.
-        Shell(Environment.SystemDirectory & "\..\..\program files\internet explorer\iexplore.exe " & Application.StartupPath & "\ConceptTours\checker.html", AppWinStyle.NormalFocus)
+        ' Two parent steps from the system directory reach the drive root. The page path is
+        ' quoted, so it stays one argument when the startup path has spaces.
+        Shell(Environment.SystemDirectory & "\..\..\program files\internet explorer\iexplore.exe """ & Application.StartupPath & "\ConceptTours\checker.html""", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub lblQuickStart_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblQuickStart.LinkClicked
-        Shell(Environment.SystemDirectory & "\..\..\program files\internet explorer\iexplore.exe " & Application.StartupPath & "\QuickStartGuide\QuickStartGuideTemplate.htm", AppWinStyle.NormalFocus)
+        Shell(Environment.SystemDirectory & "\..\..\program files\internet explorer\iexplore.exe """ & Application.StartupPath & "\QuickStartGuide\QuickStartGuideTemplate.htm""", AppWinStyle.NormalFocus)
     End Sub
 
     ''---------------WideForm-----------------------
