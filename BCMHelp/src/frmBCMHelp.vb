@@ -71,14 +71,13 @@ Public Class frmBCMHelp
         ' started by WM_NCLBUTTONDOWN take the input. HTCAPTION makes a press anywhere on the form
         ' drag it like a title bar.
         ReleaseCapture()
-        SendMessage(Me.Handle, &HA1, HTCAPTION, 0&)
+        SendMessage(Me.Handle, WM_NCLBUTTONDOWN, HTCAPTION, 0&)
     End Sub
 
     Private Sub frmBCMHelp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim FirstInstance As Boolean = True
         ' GetProcessesByName includes this process, so PrevInstance is True only when at least two
         ' copies run. End then quits this one.
-        If PrevInstance() = FirstInstance Then
+        If PrevInstance() Then
             End
         End If
         CurrentColorScheme = "Blue"
@@ -117,7 +116,6 @@ Public Class frmBCMHelp
         clrLightSilver = Color.FromArgb(255, 237, 237, 244)
         clrSilver = Color.FromArgb(255, 178, 178, 198)
 
-        Dim br As Drawing2D.LinearGradientBrush
         Dim brgold As Drawing2D.LinearGradientBrush
         Dim brblue As Drawing2D.LinearGradientBrush
         Dim brolive As Drawing2D.LinearGradientBrush
@@ -134,7 +132,7 @@ Public Class frmBCMHelp
         Dim br_darksilver As New SolidBrush(clrDarkSilver)
         Dim BulletEllipse1 As Rectangle
         Dim BulletEllipse2 As Rectangle
-        Dim pinkbrush As SolidBrush
+        Dim br_goldenrod As SolidBrush
         penhead1 = New Pen(clrLightBlue)
         recHead = New Rectangle(0, 0, 196, 31)
         Dim brgold_outline As Drawing2D.LinearGradientBrush
@@ -152,7 +150,7 @@ Public Class frmBCMHelp
         br_background = New SolidBrush(Color.White)
         ' An angle of 90 runs the gradient top to bottom. The fill below is 4 px taller than this
         ' rectangle, so the gradient repeats at the bottom edge.
-        br = New Drawing2D.LinearGradientBrush(recBackground, clrLightBlue, clrBlue, 90)
+        brblue = New Drawing2D.LinearGradientBrush(recBackground, clrLightBlue, clrBlue, 90)
         brolive = New Drawing2D.LinearGradientBrush(recBackground, clrLightOlive, clrOlive, 90)
         brsilver = New Drawing2D.LinearGradientBrush(recBackground, clrLightSilver, clrSilver, 90)
         brblue_outline = New Drawing2D.LinearGradientBrush(recBackground, clrLightBlue, clrDarkBlue, Drawing2D.LinearGradientMode.Horizontal)
@@ -165,7 +163,7 @@ Public Class frmBCMHelp
         '--- See Also
         BulletEllipse1 = New Rectangle(28, 162, 6, 6)
         BulletEllipse2 = New Rectangle(28, 187, 6, 6)
-        pinkbrush = CType(Brushes.Goldenrod, SolidBrush)
+        br_goldenrod = CType(Brushes.Goldenrod, SolidBrush)
 
         Dim ty As Font = New Font("Tahoma", 8, FontStyle.Bold)
         Dim tytl As Font = New Font("Tahoma", 11, FontStyle.Bold)
@@ -191,7 +189,7 @@ Public Class frmBCMHelp
         ' areas unpainted.
         Select Case CurrentColorScheme
             Case "Blue"
-                e.Graphics.FillRectangle(br, 0, 32, 196, ScrHt - AppHt)
+                e.Graphics.FillRectangle(brblue, 0, 32, 196, ScrHt - AppHt)
             Case "Olive"
                 e.Graphics.FillRectangle(brolive, 0, 32, 196, ScrHt - AppHt)
             Case "Silver"
@@ -254,8 +252,8 @@ Public Class frmBCMHelp
                 e.Graphics.FillRectangle(br_silver, 9, 151, 177, 57)
         End Select
         '--sets bullet ellipse at "see also"
-        e.Graphics.FillEllipse(pinkbrush, BulletEllipse1)
-        e.Graphics.FillEllipse(pinkbrush, BulletEllipse2)
+        e.Graphics.FillEllipse(br_goldenrod, BulletEllipse1)
+        e.Graphics.FillEllipse(br_goldenrod, BulletEllipse2)
 
         '- set images
         ' The images shown until now are let go once the scheme's images have replaced them.
@@ -327,7 +325,7 @@ Public Class frmBCMHelp
         End If
 
         ' The brushes, pens and fonts made for this paint are let go once it is done.
-        For Each PaintTool As IDisposable In New IDisposable() {br, brgold, brolive, brsilver, penhead1, br_blue, br_olive, br_silver, br_darkblue, br_darkolive, br_darksilver, brblue_outline, brolive_outline, brsilver_outline, br_white, br_black, br_dkblue, br_background, ty, tytl}
+        For Each PaintTool As IDisposable In New IDisposable() {brblue, brgold, brolive, brsilver, penhead1, br_blue, br_olive, br_silver, br_darkblue, br_darkolive, br_darksilver, brblue_outline, brolive_outline, brsilver_outline, br_white, br_black, br_dkblue, br_background, ty, tytl}
             PaintTool.Dispose()
         Next
 
