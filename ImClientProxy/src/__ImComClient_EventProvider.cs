@@ -9,12 +9,10 @@ namespace ImClientProxy
     {
         private void Init()
         {
-            UCOMIConnectionPoint aucomiconnectionpoint = null;
-            Guid __uuidof = new Guid(new Byte[] {13, 247, 198, 38, 141, 50, 179, 76, 176, 180, 60, 61, 20, 23, 252, 88});
+            Guid __uuidof = typeof(__ImComClient).GUID;
             // The notification point is found by interface id. The list is created alongside it,
             // and removal clears both together.
-            m_ConnectionPointContainer.FindConnectionPoint(ref __uuidof, out aucomiconnectionpoint);
-            m_ConnectionPoint = (UCOMIConnectionPoint) aucomiconnectionpoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref __uuidof, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
 
@@ -32,13 +30,11 @@ namespace ImClientProxy
                 // Each handler gets its own sink and its own Advise, so adding one handler twice
                 // registers it twice.
                 __ImComClient_SinkHelper sinkhelper = new __ImComClient_SinkHelper();
-                int dwCookie = 0;
-                m_ConnectionPoint.Advise((__ImComClient_SinkHelper)sinkhelper, out dwCookie);
                 // Unadvise accepts only the cookie that Advise returned, so the cookie is kept
                 // with its sink.
-                sinkhelper.m_dwCookie = dwCookie;
+                m_ConnectionPoint.Advise(sinkhelper, out sinkhelper.m_dwCookie);
                 sinkhelper.m_DocumentErrorEventDelegate = value;
-                m_aEventSinkHelpers.Add((__ImComClient_SinkHelper)sinkhelper);
+                m_aEventSinkHelpers.Add(sinkhelper);
             }
             finally
             {
@@ -58,7 +54,7 @@ namespace ImClientProxy
                 for (int index1 = 0; index1 < count; ++index1)
                 {
                     __ImComClient_SinkHelper sinkhelper = (__ImComClient_SinkHelper)m_aEventSinkHelpers[index1];
-                    if (sinkhelper.m_DocumentErrorEventDelegate == null || !((Delegate)sinkhelper.m_DocumentErrorEventDelegate).Equals((object)value))
+                    if (sinkhelper.m_DocumentErrorEventDelegate == null || !sinkhelper.m_DocumentErrorEventDelegate.Equals(value))
                         continue;
                     m_aEventSinkHelpers.RemoveAt(index1);
                     m_ConnectionPoint.Unadvise(sinkhelper.m_dwCookie);
@@ -90,11 +86,9 @@ namespace ImClientProxy
                 if (m_ConnectionPoint == null)
                     Init();
                 __ImComClient_SinkHelper sinkhelper = new __ImComClient_SinkHelper();
-                int dwCookie = 0;
-                m_ConnectionPoint.Advise((__ImComClient_SinkHelper)sinkhelper, out dwCookie);
-                sinkhelper.m_dwCookie = dwCookie;
+                m_ConnectionPoint.Advise(sinkhelper, out sinkhelper.m_dwCookie);
                 sinkhelper.m_StatisticsEventDelegate = value;
-                m_aEventSinkHelpers.Add((__ImComClient_SinkHelper)sinkhelper);
+                m_aEventSinkHelpers.Add(sinkhelper);
             }
             finally
             {
@@ -113,7 +107,7 @@ namespace ImClientProxy
                 for (int index1 = 0; index1 < count; ++index1)
                 {
                     __ImComClient_SinkHelper sinkhelper = (__ImComClient_SinkHelper)m_aEventSinkHelpers[index1];
-                    if (sinkhelper.m_StatisticsEventDelegate == null || !((Delegate)sinkhelper.m_StatisticsEventDelegate).Equals((object)value))
+                    if (sinkhelper.m_StatisticsEventDelegate == null || !sinkhelper.m_StatisticsEventDelegate.Equals(value))
                         continue;
                     m_aEventSinkHelpers.RemoveAt(index1);
                     m_ConnectionPoint.Unadvise(sinkhelper.m_dwCookie);
@@ -142,7 +136,7 @@ namespace ImClientProxy
             // Cleanup runs now, and the finalizer is then suppressed so it does not run a second
             // time.
             Finalize();
-            GC.SuppressFinalize((object)this);
+            GC.SuppressFinalize(this);
         }
 
         private UCOMIConnectionPointContainer m_ConnectionPointContainer;

@@ -21,10 +21,8 @@ namespace Microsoft.Office.Interop.OutlookViewCtl {
         }
         
         private void Init() {
-            UCOMIConnectionPoint aucomiconnectionpoint = null;
             Guid __uuidof = typeof(ViewCtlEvents).GUID;
-            m_ConnectionPointContainer.FindConnectionPoint(ref __uuidof, out aucomiconnectionpoint);
-            m_ConnectionPoint = aucomiconnectionpoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref __uuidof, out m_ConnectionPoint);
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
@@ -33,9 +31,7 @@ namespace Microsoft.Office.Interop.OutlookViewCtl {
             try {
                 if (m_ConnectionPoint == null)
                     Init();
-                int dwCookie = 0;
-                m_ConnectionPoint.Advise(sinkhelper, out dwCookie);
-                sinkhelper.m_dwCookie = dwCookie;
+                m_ConnectionPoint.Advise(sinkhelper, out sinkhelper.m_dwCookie);
                 m_aEventSinkHelpers.Add(sinkhelper);
             }
             finally {
