@@ -157,30 +157,30 @@ namespace mscomctl {
     }
 
     /// <summary>
-    /// A TypeLibType of 16 marks the enum as hidden in the type library. It carries no GUID, unlike
-    /// the control enums above.
+    /// TypeLibTypeFlags.FHidden marks the enum as hidden in the type library. It carries no GUID,
+    /// unlike the control enums above.
     /// </summary>
-    [TypeLibTypeAttribute(((short)16))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FHidden)]
     public enum VB4AppearanceConstants {
 
-        [TypeLibVarAttribute(((short)64))]
+        [TypeLibVarAttribute(TypeLibVarFlags.FHidden)]
         vbFlat = 0,
 
-        [TypeLibVarAttribute(((short)64))]
+        [TypeLibVarAttribute(TypeLibVarFlags.FHidden)]
         vb3D = 1,
     }
 
     /// <summary>
     /// The event-source name must end in a double null character, as the attribute's format
-    /// requires. Dropping the terminators breaks event hookup. A TypeLibType of 38 marks the class
+    /// requires. Dropping the terminators breaks event hookup. Its TypeLibType flags mark the class
     /// as a creatable, licensed control.
     /// </summary>
     [ComSourceInterfacesAttribute("mscomctl.ISliderEvents\0\0")]
     [ComImportAttribute()]
-    [TypeLibTypeAttribute(((short)38))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     [GuidAttribute("F08DF954-8592-11D1-B16A-00C0F0283628")]
     [DefaultMemberAttribute("_Value")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class SliderClass : ISlider, Slider, ISliderEvents_Event {
 
         /// <summary>
@@ -206,11 +206,11 @@ namespace mscomctl {
         public virtual extern void ClearSel();
 
         /// <summary>
-        /// A TypeLibFunc of 64 marks the method as hidden. It is still callable.
+        /// TypeLibFuncFlags.FHidden marks the method as hidden. It is still callable.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispIdAttribute(-551)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         public virtual extern void DoClick();
 
         /// <summary>
@@ -222,14 +222,14 @@ namespace mscomctl {
 
         [MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispIdAttribute(-552)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         public virtual extern void AboutBox();
     }
 
     [ComImportAttribute()]
     [GuidAttribute("1EFB659A-857C-11D1-B16A-00C0F0283628")]
     [DefaultMemberAttribute("_ObjectDefault")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class TabClass : ITab, Tab {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -240,7 +240,7 @@ namespace mscomctl {
 
     [ComImportAttribute()]
     [GuidAttribute("1EFB6598-857C-11D1-B16A-00C0F0283628")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class TabsClass : ITabs, Tabs, IEnumerable {
 
         /// <summary>
@@ -282,7 +282,7 @@ namespace mscomctl {
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(-4)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         [return: MarshalAsAttribute(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.5000.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
         public virtual extern IEnumerator GetEnumerator();
     }
@@ -293,10 +293,10 @@ namespace mscomctl {
     /// </summary>
     [ComSourceInterfacesAttribute("mscomctl.IProgressBarEvents\0\0")]
     [ComImportAttribute()]
-    [TypeLibTypeAttribute(((short)38))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     [GuidAttribute("35053A22-8589-11D1-B16A-00C0F0283628")]
     [DefaultMemberAttribute("ControlDefault")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class ProgressBarClass : IProgressBar, ProgressBar, IProgressBarEvents_Event {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -309,7 +309,7 @@ namespace mscomctl {
         public virtual extern void OLEDrag();
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         [DispIdAttribute(-552)]
         public virtual extern void AboutBox();
 
@@ -324,9 +324,9 @@ namespace mscomctl {
 
     [ComSourceInterfacesAttribute("mscomctl.IStatusBarEvents\0\0")]
     [ComImportAttribute()]
-    [TypeLibTypeAttribute(((short)38))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     [GuidAttribute("8E3867A3-8586-11D1-B16A-00C0F0283628")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class StatusBarClass : IStatusBar, StatusBar, IStatusBarEvents_Event {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -344,15 +344,15 @@ namespace mscomctl {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(-552)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         public virtual extern void AboutBox();
     }
 
     [ComSourceInterfacesAttribute("mscomctl.IToolbarEvents\0\0")]
     [ComImportAttribute()]
-    [TypeLibTypeAttribute(((short)38))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     [GuidAttribute("66833FE6-8583-11D1-B16A-00C0F0283628")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class ToolbarClass : IToolbar, Toolbar, IToolbarEvents_Event {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -396,7 +396,7 @@ namespace mscomctl {
         public virtual extern void OLEDrag();
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         [DispIdAttribute(-552)]
         public virtual extern void AboutBox();
 
@@ -418,18 +418,18 @@ namespace mscomctl {
     [ComSourceInterfacesAttribute("mscomctl.ITreeViewEvents\0\0")]
     [ComImportAttribute()]
     [GuidAttribute("C74190B6-8589-11D1-B16A-00C0F0283628")]
-    [TypeLibTypeAttribute(((short)38))]
-    [ClassInterfaceAttribute(((short)0))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class TreeViewClass : ITreeView, TreeView, ITreeViewEvents_Event {
 
         /// <summary>
-        /// A TypeLibFunc of 1024 marks the member as non-browsable. It is hidden from property
-        /// browsers but stays available in code. The node goes in as a VARIANT by reference.
+        /// TypeLibFuncFlags.FNonBrowsable marks the member as non-browsable. It is hidden from
+        /// property browsers but stays available in code. The node goes in as a VARIANT by reference.
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
         [DispIdAttribute(1)]
-        [TypeLibFuncAttribute(((short)1024))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FNonBrowsable)]
         public virtual extern void let_DropHighlight([InAttribute()] [MarshalAsAttribute(UnmanagedType.Struct)] ref object ppNode);
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -445,7 +445,7 @@ namespace mscomctl {
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
         [DispIdAttribute(11)]
-        [TypeLibFuncAttribute(((short)1024))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FNonBrowsable)]
         public virtual extern void let_SelectedItem([InAttribute()] [MarshalAsAttribute(UnmanagedType.Struct)] ref object ppNode);
 
         /// <summary>
@@ -463,7 +463,7 @@ namespace mscomctl {
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(14)]
-        [TypeLibFuncAttribute(((short)1024))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAsAttribute(UnmanagedType.Interface)]
         public virtual extern Node HitTest([InAttribute()] float x, [InAttribute()] float y);
 
@@ -473,7 +473,7 @@ namespace mscomctl {
         /// </summary>
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(15)]
-        [TypeLibFuncAttribute(((short)1024))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FNonBrowsable)]
         public virtual extern int GetVisibleCount();
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -486,7 +486,7 @@ namespace mscomctl {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [DispIdAttribute(-552)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         public virtual extern void AboutBox();
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -496,9 +496,9 @@ namespace mscomctl {
 
     [ComSourceInterfacesAttribute("mscomctl.ITabStripEvents\0\0")]
     [ComImportAttribute()]
-    [TypeLibTypeAttribute(((short)38))]
+    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FLicensed | TypeLibTypeFlags.FControl)]
     [GuidAttribute("1EFB6596-857C-11D1-B16A-00C0F0283628")]
-    [ClassInterfaceAttribute(((short)0))]
+    [ClassInterfaceAttribute(ClassInterfaceType.None)]
     public class TabStripClass : ITabStrip, TabStrip, ITabStripEvents_Event {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
@@ -513,7 +513,7 @@ namespace mscomctl {
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         [SpecialNameAttribute()]
-        [TypeLibFuncAttribute(((short)1024))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FNonBrowsable)]
         [DispIdAttribute(15)]
         public virtual extern void let_SelectedItem([InAttribute()] [MarshalAsAttribute(UnmanagedType.Struct)] ref object ppSelectedItem);
 
@@ -526,7 +526,7 @@ namespace mscomctl {
         public virtual extern void OLEDrag();
 
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
-        [TypeLibFuncAttribute(((short)64))]
+        [TypeLibFuncAttribute(TypeLibFuncFlags.FHidden)]
         [DispIdAttribute(-552)]
         public virtual extern void AboutBox();
 
